@@ -1,0 +1,159 @@
+Public Class UserPassMain
+    Dim strUserBase As String = ""
+    Dim iUsernameLength As Integer = 0
+    Dim iPasswordLength As Integer = 0
+    Dim strpassPhrase As String = ""
+    Dim iUsernameCount As Integer = 1
+    Dim strFilename As String = ""
+    Dim strExtension As String = ".csv"
+    Dim bOnepassword As Boolean = False
+
+    Private Sub btnAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbout.Click
+        AboutBox.Show()
+    End Sub
+
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        Me.Close()
+    End Sub
+
+    'Get user's documents folder for file save dialog box
+    Public Function GetOSVersion() As String
+        ' Returns the user's Documents folder, which the save dialog opens in.
+        Return Environment.GetFolderPath(Environment.SpecialFolder.Personal)
+    End Function
+
+    'Generate user names and passwords
+    Private Sub btnGenerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGenerate.Click
+        'Declare variables
+        'Counter to use to generate next user number
+        Dim iLoopCounter As Integer = 1
+        'File path for OS location
+        Dim strFilePath As String
+        'Temporary username
+        Dim strUserName As String = ""
+        Dim strPassHash As String = ""
+        Dim strDisplayUser As String = ""
+        Dim strDisplayPass As String = ""
+        Dim strCombine As String = ""
+        Dim strBuffer As String
+        Dim strReturn As String = ""
+        Dim strPass As String = ""
+        Dim strSuperUserName As String = ""
+        Dim strCurrentUser As String = ""
+        Dim bError As Boolean = False
+
+        Dim osversion = GetOSVersion()
+        strCurrentUser = osversion.ToString
+        strUserName = ""
+        bError = False
+
+        'Determine if there is either a username base or a password entered
+        Try
+
+            ' The control limits keep these values at 1 to 250 names and 8 to 12 characters.
+            iUsernameCount = CInt(nudUsernameCount.Value)
+            iPasswordLength = CInt(nudPasswordLength.Value)
+            strpassPhrase = tbPasswordKey.Text.ToString()
+            strUserBase = tbUsernameBase.Text.ToString
+
+            ' Only empty inputs are rejected. The base is checked first, so if both are empty only
+            ' the base message shows.
+            If (strUserBase.ToString = "" Or strpassPhrase.ToString = "") Then
+                If (strUserBase.ToString() = "") Then
+                    MessageBox.Show(My.Resources.UserNameError.ToString, My.Resources.UserNameErrorHdr.ToString)
+                    bError = True
+                    tbUsernameBase.Focus()
+                ElseIf (strpassPhrase.ToString = "") Then
+                    MessageBox.Show(My.Resources.PassPhraseError.ToString, My.Resources.PassPhraseErrorHdr.ToString)
+                    bError = True
+                    tbPasswordKey.Focus()
+                End If
+            End If
+
+            If (Not bError) Then
+                If (Not bOnepassword) Then
+                    'Determine to create 1 username/password or >1 usernames and passwords
+                    If (iUsernameCount = 1) Then
+                        'Concatenate username and  number 1 in case only 1 username is generated
+                        strUserName = (strUserBase.ToString & iUsernameCount.ToString)
+                        ' For a single name the seed is the base plus "1", the same text as the
+                        ' name itself. Base "abcd" gives the seed "abcd1".
+                        strPassHash = Crypto.Encrypt(strUserBase & iUsernameCount.ToString, strpassPhrase.ToString)
+                        'Get number of characters determined by user input
+                        strPassHash = Strings.Left(strPassHash, iPasswordLength)
+                        'Write generated username and password to screen
+                        tb1User.Text = strUserName.ToString
+                        tb1Pass.Text = strPassHash.ToString
+                    Else
+                        'Determine whether to save a text file
+                        SaveFileDialog1.AddExtension = True
+                        SaveFileDialog1.InitialDirectory = strCurrentUser.ToString
+                        SaveFileDialog1.Filter = "CSV Files (*.csv)|*.csv"
+                        SaveFileDialog1.FilterIndex = 1
+                        strSuperUserName = (strUserBase.ToString & strExtension.ToString)
+                        SaveFileDialog1.FileName = strSuperUserName.ToString
+                        ' Cancelling the dialog writes nothing and shows no message.
+                        If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
+                            strSuperUserName = SaveFileDialog1.FileName
+                            ' StreamWriter replaces an existing file of the same name.
+                            Using objWriter As New System.IO.StreamWriter(strSuperUserName)
+                                'Else create > 1 username and password
+                                'Write username and password combinations to text file
+                                For iLoopCounter = 1 To iUsernameCount
+                                    strUserName = (strUserBase.ToString & iLoopCounter.ToString)
+                                    ' The seed is the numbered name followed by the total count,
+                                    ' not the loop number, so changing the count changes every
+                                    ' password in the file. For base "abcd" and count 3, the name
+                                    ' "abcd2" is seeded with "abcd23".
+                                    strPassHash = Crypto.Encrypt(strUserName.ToString & iUsernameCount.ToString, strpassPhrase.ToString)
+                                    strPassHash = Strings.Left(strPassHash, iPasswordLength)
+                                    ' Each row is name,password, with no header line and no
+                                    ' quoting.
+                                    strCombine = (strUserName.ToString & "," & strPassHash.ToString)
+                                    objWriter.WriteLine(strCombine.ToString)
+                                Next
+                                objWriter.Close()
+                            End Using
+                            MessageBox.Show(My.Resources.FileWritten.ToString & strSuperUserName.ToString, My.Resources.FileWrittenHdr.ToString)
+                        End If
+                    End If
+                Else
+                    'If Only comfirm password is selected
+                    strUserName = (strUserBase.ToString)
+                    ' The seed is the typed name followed by the count box's value, which is still
+                    ' read while the box is disabled. Entering "abcd1" with a count of 1 gives the
+                    ' seed "abcd11".
+                    strPassHash = Crypto.Encrypt(strUserBase & iUsernameCount.ToString, strpassPhrase.ToString)
+                    'Get number of characters determined by user input
+                    strPassHash = Strings.Left(strPassHash, iPasswordLength)
+                    'Write generated username and password to screen
+                    tb1User.Text = strUserName.ToString
+                    tb1Pass.Text = strPassHash.ToString
+                End If
+            End If
+        Catch ex As Exception
+            ' Any exception in this block, not only a file error, shows this same message.
+            MessageBox.Show(My.Resources.FileOpenErrorMsg, _
+                                        My.Resources.HdrFileOpenError, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelp.Click
+        Help.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Switches between recreating one password and generating numbered names.
+    ''' </summary>
+    Private Sub cbPasswordOnly_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbPasswordOnly.CheckedChanged
+        If cbPasswordOnly.Checked Then
+            lblUsername.Text = "Enter Username"
+            nudUsernameCount.Enabled = False
+            bOnepassword = True
+        Else
+            lblUsername.Text = "Username Base"
+            nudUsernameCount.Enabled = True
+            bOnepassword = False
+        End If
+    End Sub
+End Class
