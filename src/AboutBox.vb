@@ -1,0 +1,14 @@
+Public Class AboutBox
+
+    'Show the program's title, version and description from its assembly information
+    Private Sub AboutBox_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Text = "About " & My.Application.Info.Title
+        lblTitle.Text = My.Application.Info.Title
+        lblVersion.Text = "Version " & My.Application.Info.Version.ToString
+        lblDescription.Text = My.Application.Info.Description
+    End Sub
+
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        Me.Close()
+    End Sub
+End Class
