@@ -9,15 +9,26 @@ Friend Module Ui
         Return main
     End Function
 
-    ''' <summary>Clicks the button, answers each modal dialog it opens with answer, and returns those dialogs.</summary>
+    ''' <summary>
+    ''' Clicks the button, answers each modal dialog it opens with answer, and returns those dialogs.
+    ''' An answer that fails closes its dialog, so the click returns and the failure is thrown.
+    ''' </summary>
     Function ClickAnswering(ByVal button As Button, ByVal answer As Action(Of Form)) As List(Of Form)
         Dim dialogs As New List(Of Form)
+        Dim failure As Exception = Nothing
         Using timer As New Timer With {.Interval = 50}
             AddHandler timer.Tick, Sub()
                                        For Each dialog As Form In Application.OpenForms
                                            If dialog.Modal AndAlso Not dialogs.Contains(dialog) Then
                                                dialogs.Add(dialog)
-                                               dialog.BeginInvoke(answer, dialog)
+                                               dialog.BeginInvoke(New Action(Sub()
+                                                                                 Try
+                                                                                     answer(dialog)
+                                                                                 Catch ex As Exception
+                                                                                     failure = ex
+                                                                                     dialog.Close()
+                                                                                 End Try
+                                                                             End Sub))
                                                Exit For
                                            End If
                                        Next
@@ -25,6 +36,7 @@ Friend Module Ui
             timer.Start()
             button.PerformClick()
         End Using
+        If failure IsNot Nothing Then Throw failure
         Return dialogs
     End Function
 
