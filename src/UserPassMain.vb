@@ -76,9 +76,9 @@ Public Class UserPassMain
                     If (iUsernameCount = 1) Then
                         'Concatenate username and  number 1 in case only 1 username is generated
                         strUserName = (strUserBase.ToString & iUsernameCount.ToString)
-                        ' For a single name the seed is the base plus "1", the same text as the
-                        ' name itself. Base "abcd" gives the seed "abcd1".
-                        strPassHash = Crypto.Encrypt(strUserBase & iUsernameCount.ToString, strpassPhrase.ToString)
+                        ' As in the file and in Create 1 Password, the seed is the numbered name
+                        ' followed by the count. Base "abcd" gives the seed "abcd11".
+                        strPassHash = Crypto.Encrypt(strUserName.ToString & iUsernameCount.ToString, strpassPhrase.ToString)
                         'Get number of characters determined by user input
                         strPassHash = Strings.Left(strPassHash, iPasswordLength)
                         'Write generated username and password to screen

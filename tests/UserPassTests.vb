@@ -75,8 +75,14 @@ Public Class UserPassTests
             Fill(main, "abcd", "secret", 10, 1)
             main.btnGenerate.PerformClick()
             Assert.Equal("abcd1", main.tb1User.Text)
-            Assert.Equal(Left(Crypto.Encrypt("abcd1", "secret"), 10), main.tb1Pass.Text)
+            Assert.Equal(Left(Crypto.Encrypt("abcd11", "secret"), 10), main.tb1Pass.Text)
             Assert.Equal(10, main.tb1Pass.Text.Length)
+
+            Dim shown = main.tb1Pass.Text
+            main.cbPasswordOnly.Checked = True
+            main.tbUsernameBase.Text = "abcd1"
+            main.btnGenerate.PerformClick()
+            Assert.Equal(shown, main.tb1Pass.Text)
         End Using
     End Sub
 
