@@ -17,7 +17,7 @@ Public Class UserPassMain
     End Sub
 
     'Get user's documents folder for file save dialog box
-    Public Function GetOSVersion() As String
+    Public Function GetDocumentsFolder() As String
         ' Returns the user's Documents folder, which the save dialog opens in.
         Return Environment.GetFolderPath(Environment.SpecialFolder.Personal)
     End Function
@@ -27,8 +27,8 @@ Public Class UserPassMain
         'Declare variables
         'Counter to use to generate next user number
         Dim iLoopCounter As Integer = 1
-        'File path for OS location
-        Dim strFilePath As String
+        'Documents folder the save dialog opens in
+        Dim strDocumentsFolder As String
         'Temporary username
         Dim strUserName As String = ""
         Dim strPassHash As String = ""
@@ -38,12 +38,9 @@ Public Class UserPassMain
         Dim strBuffer As String
         Dim strReturn As String = ""
         Dim strPass As String = ""
-        Dim strSuperUserName As String = ""
-        Dim strCurrentUser As String = ""
         Dim bError As Boolean = False
 
-        Dim osversion = GetOSVersion()
-        strCurrentUser = osversion.ToString
+        strDocumentsFolder = GetDocumentsFolder()
         strUserName = ""
         bError = False
 
@@ -87,16 +84,16 @@ Public Class UserPassMain
                     Else
                         'Determine whether to save a text file
                         SaveFileDialog1.AddExtension = True
-                        SaveFileDialog1.InitialDirectory = strCurrentUser.ToString
+                        SaveFileDialog1.InitialDirectory = strDocumentsFolder
                         SaveFileDialog1.Filter = "CSV Files (*.csv)|*.csv"
                         SaveFileDialog1.FilterIndex = 1
-                        strSuperUserName = (strUserBase.ToString & strExtension.ToString)
-                        SaveFileDialog1.FileName = strSuperUserName.ToString
+                        strFilename = (strUserBase.ToString & strExtension.ToString)
+                        SaveFileDialog1.FileName = strFilename.ToString
                         ' Cancelling the dialog writes nothing and shows no message.
                         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-                            strSuperUserName = SaveFileDialog1.FileName
+                            strFilename = SaveFileDialog1.FileName
                             ' StreamWriter replaces an existing file of the same name.
-                            Using objWriter As New System.IO.StreamWriter(strSuperUserName)
+                            Using objWriter As New System.IO.StreamWriter(strFilename)
                                 'Else create > 1 username and password
                                 'Write username and password combinations to text file
                                 For iLoopCounter = 1 To iUsernameCount
@@ -114,7 +111,7 @@ Public Class UserPassMain
                                 Next
                                 objWriter.Close()
                             End Using
-                            MessageBox.Show(My.Resources.FileWritten.ToString & strSuperUserName.ToString, My.Resources.FileWrittenHdr.ToString)
+                            MessageBox.Show(My.Resources.FileWritten.ToString & strFilename.ToString, My.Resources.FileWrittenHdr.ToString)
                         End If
                     End If
                 Else
