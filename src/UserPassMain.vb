@@ -50,18 +50,18 @@ Public Class UserPassMain
             ' The control limits keep these values at 1 to 250 names and 8 to 12 characters.
             iUsernameCount = CInt(nudUsernameCount.Value)
             iPasswordLength = CInt(nudPasswordLength.Value)
-            strpassPhrase = tbPasswordKey.Text.ToString()
-            strUserBase = tbUsernameBase.Text.ToString
+            strpassPhrase = tbPasswordKey.Text
+            strUserBase = tbUsernameBase.Text
 
             ' Only empty inputs are rejected. The base is checked first, so if both are empty only
             ' the base message shows.
-            If (strUserBase.ToString = "" Or strpassPhrase.ToString = "") Then
-                If (strUserBase.ToString() = "") Then
-                    MessageBox.Show(My.Resources.UserNameError.ToString, My.Resources.UserNameErrorHdr.ToString)
+            If (strUserBase = "" Or strpassPhrase = "") Then
+                If (strUserBase = "") Then
+                    MessageBox.Show(My.Resources.UserNameError, My.Resources.UserNameErrorHdr)
                     bError = True
                     tbUsernameBase.Focus()
-                ElseIf (strpassPhrase.ToString = "") Then
-                    MessageBox.Show(My.Resources.PassPhraseError.ToString, My.Resources.PassPhraseErrorHdr.ToString)
+                ElseIf (strpassPhrase = "") Then
+                    MessageBox.Show(My.Resources.PassPhraseError, My.Resources.PassPhraseErrorHdr)
                     bError = True
                     tbPasswordKey.Focus()
                 End If
@@ -72,23 +72,23 @@ Public Class UserPassMain
                     'Determine to create 1 username/password or >1 usernames and passwords
                     If (iUsernameCount = 1) Then
                         'Concatenate username and  number 1 in case only 1 username is generated
-                        strUserName = (strUserBase.ToString & iUsernameCount.ToString)
+                        strUserName = (strUserBase & iUsernameCount.ToString)
                         ' As in the file and in Create 1 Password, the seed is the numbered name
                         ' followed by the count. Base "abcd" gives the seed "abcd11".
-                        strPassHash = Crypto.Encrypt(strUserName.ToString & iUsernameCount.ToString, strpassPhrase.ToString)
+                        strPassHash = Crypto.Encrypt(strUserName & iUsernameCount.ToString, strpassPhrase)
                         'Get number of characters determined by user input
                         strPassHash = Strings.Left(strPassHash, iPasswordLength)
                         'Write generated username and password to screen
-                        tb1User.Text = strUserName.ToString
-                        tb1Pass.Text = strPassHash.ToString
+                        tb1User.Text = strUserName
+                        tb1Pass.Text = strPassHash
                     Else
                         'Determine whether to save a text file
                         SaveFileDialog1.AddExtension = True
                         SaveFileDialog1.InitialDirectory = strDocumentsFolder
                         SaveFileDialog1.Filter = "CSV Files (*.csv)|*.csv"
                         SaveFileDialog1.FilterIndex = 1
-                        strFilename = (strUserBase.ToString & strExtension.ToString)
-                        SaveFileDialog1.FileName = strFilename.ToString
+                        strFilename = (strUserBase & strExtension)
+                        SaveFileDialog1.FileName = strFilename
                         ' Cancelling the dialog writes nothing and shows no message.
                         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                             strFilename = SaveFileDialog1.FileName
@@ -97,35 +97,35 @@ Public Class UserPassMain
                                 'Else create > 1 username and password
                                 'Write username and password combinations to text file
                                 For iLoopCounter = 1 To iUsernameCount
-                                    strUserName = (strUserBase.ToString & iLoopCounter.ToString)
+                                    strUserName = (strUserBase & iLoopCounter.ToString)
                                     ' The seed is the numbered name followed by the total count,
                                     ' not the loop number, so changing the count changes every
                                     ' password in the file. For base "abcd" and count 3, the name
                                     ' "abcd2" is seeded with "abcd23".
-                                    strPassHash = Crypto.Encrypt(strUserName.ToString & iUsernameCount.ToString, strpassPhrase.ToString)
+                                    strPassHash = Crypto.Encrypt(strUserName & iUsernameCount.ToString, strpassPhrase)
                                     strPassHash = Strings.Left(strPassHash, iPasswordLength)
                                     ' Each row is name,password, with no header line and no
                                     ' quoting.
-                                    strCombine = (strUserName.ToString & "," & strPassHash.ToString)
-                                    objWriter.WriteLine(strCombine.ToString)
+                                    strCombine = (strUserName & "," & strPassHash)
+                                    objWriter.WriteLine(strCombine)
                                 Next
                                 objWriter.Close()
                             End Using
-                            MessageBox.Show(My.Resources.FileWritten.ToString & strFilename.ToString, My.Resources.FileWrittenHdr.ToString)
+                            MessageBox.Show(My.Resources.FileWritten & strFilename, My.Resources.FileWrittenHdr)
                         End If
                     End If
                 Else
                     'If Only comfirm password is selected
-                    strUserName = (strUserBase.ToString)
+                    strUserName = strUserBase
                     ' The seed is the typed name followed by the count box's value, which is still
                     ' read while the box is disabled. Entering "abcd1" with a count of 1 gives the
                     ' seed "abcd11".
-                    strPassHash = Crypto.Encrypt(strUserBase & iUsernameCount.ToString, strpassPhrase.ToString)
+                    strPassHash = Crypto.Encrypt(strUserBase & iUsernameCount.ToString, strpassPhrase)
                     'Get number of characters determined by user input
                     strPassHash = Strings.Left(strPassHash, iPasswordLength)
                     'Write generated username and password to screen
-                    tb1User.Text = strUserName.ToString
-                    tb1Pass.Text = strPassHash.ToString
+                    tb1User.Text = strUserName
+                    tb1Pass.Text = strPassHash
                 End If
             End If
         Catch ex As Exception
