@@ -1,6 +1,5 @@
 Public Class UserPassMain
     Dim strUserBase As String = ""
-    Dim iUsernameLength As Integer = 0
     Dim iPasswordLength As Integer = 0
     Dim strpassPhrase As String = ""
     Dim iUsernameCount As Integer = 1
@@ -32,12 +31,7 @@ Public Class UserPassMain
         'Temporary username
         Dim strUserName As String = ""
         Dim strPassHash As String = ""
-        Dim strDisplayUser As String = ""
-        Dim strDisplayPass As String = ""
         Dim strCombine As String = ""
-        Dim strBuffer As String
-        Dim strReturn As String = ""
-        Dim strPass As String = ""
         Dim bError As Boolean = False
 
         strDocumentsFolder = GetDocumentsFolder()
